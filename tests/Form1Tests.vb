@@ -13,7 +13,7 @@ Public Class Form1Tests
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Ports, "COM1"))
-        File.WriteAllLines(ModuleFile, {"0", "5", "1"})
+        File.WriteAllLines(ModuleFile, {"F", "0", "A"})
         Environment.SetEnvironmentVariable("PACNET_PORTS", Ports)
         Form.Show()
         Field("cmbComPort").Text = "1"
@@ -51,10 +51,10 @@ Public Class Form1Tests
     <Fact>
     Public Sub ReadDIShowsValueAndLatchesMaskedByTotalChannels()
         Assert.Equal(0, Click("btnOn"))
-        Assert.Equal({"1", "5", "4"}, Shown())
+        Assert.Equal({"A", "A", "F"}, Shown())
         Field("txtTotalChannel").Text = "2"
         Assert.Equal(0, Click("btnOn"))
-        Assert.Equal({"1", "1", "0"}, Shown())
+        Assert.Equal({"2", "2", "3"}, Shown())
     End Sub
 
     <Fact>
@@ -62,17 +62,19 @@ Public Class Form1Tests
         Click("btnOn")
         Assert.Equal(0, Click("btnOff"))
         Assert.Equal({"0", "0", "0"}, Shown())
-        Assert.Equal({"1"}, File.ReadAllLines(ModuleFile))
+        Assert.Equal({"A"}, File.ReadAllLines(ModuleFile))
         Click("btnOn")
-        Assert.Equal({"1", "0", "0"}, Shown())
+        Assert.Equal({"A", "0", "0"}, Shown())
     End Sub
 
     <Fact>
     Public Sub FailuresShowMessageBoxes()
+        Click("btnOn")
         Field("cmbComPort").Text = ""
-        Assert.Equal(4, Click("btnOn"))
-        Assert.Equal(2, Click("btnOff"))
-        Assert.Equal({"0", "5", "1"}, File.ReadAllLines(ModuleFile))
+        Assert.Equal(1, Click("btnOn"))
+        Assert.Equal(1, Click("btnOff"))
+        Assert.Equal({"A", "A", "F"}, Shown())
+        Assert.Equal({"F", "0", "A"}, File.ReadAllLines(ModuleFile))
         Field("cmbComPort").Text = "1"
         Field("txtAddress").Text = "02"
         Assert.Equal(3, Click("btnOn"))
