@@ -35,10 +35,10 @@ Partial Class Form1
         Me.txtReadDIValue = New System.Windows.Forms.TextBox()
         Me.panel2 = New System.Windows.Forms.Panel()
         Me.label5 = New System.Windows.Forms.Label()
-        Me.btnOff = New System.Windows.Forms.Button()
+        Me.btnClearDILatch = New System.Windows.Forms.Button()
         Me.label10 = New System.Windows.Forms.Label()
         Me.label9 = New System.Windows.Forms.Label()
-        Me.btnOn = New System.Windows.Forms.Button()
+        Me.btnReadDI = New System.Windows.Forms.Button()
         Me.txtTotalChannel = New System.Windows.Forms.TextBox()
         Me.label2 = New System.Windows.Forms.Label()
         Me.panel1.SuspendLayout()
@@ -181,10 +181,10 @@ Partial Class Form1
         Me.panel2.Controls.Add(Me.label6)
         Me.panel2.Controls.Add(Me.txtReadDIValue)
         Me.panel2.Controls.Add(Me.label5)
-        Me.panel2.Controls.Add(Me.btnOff)
+        Me.panel2.Controls.Add(Me.btnClearDILatch)
         Me.panel2.Controls.Add(Me.label10)
         Me.panel2.Controls.Add(Me.label9)
-        Me.panel2.Controls.Add(Me.btnOn)
+        Me.panel2.Controls.Add(Me.btnReadDI)
         Me.panel2.Controls.Add(Me.txtTotalChannel)
         Me.panel2.Controls.Add(Me.label2)
         Me.panel2.Location = New System.Drawing.Point(297, 15)
@@ -199,14 +199,14 @@ Partial Class Form1
         Me.label5.Size = New System.Drawing.Size(159, 29)
         Me.label5.Text = "DI Value(HEX)"
         '
-        'btnOff
+        'btnClearDILatch
         '
-        Me.btnOff.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
-        Me.btnOff.Location = New System.Drawing.Point(151, 224)
-        Me.btnOff.Name = "btnOff"
-        Me.btnOff.Size = New System.Drawing.Size(147, 38)
-        Me.btnOff.TabIndex = 21
-        Me.btnOff.Text = "Clear DI latch"
+        Me.btnClearDILatch.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
+        Me.btnClearDILatch.Location = New System.Drawing.Point(151, 224)
+        Me.btnClearDILatch.Name = "btnClearDILatch"
+        Me.btnClearDILatch.Size = New System.Drawing.Size(147, 38)
+        Me.btnClearDILatch.TabIndex = 21
+        Me.btnClearDILatch.Text = "Clear DI latch"
         '
         'label10
         '
@@ -224,14 +224,14 @@ Partial Class Form1
         Me.label9.Size = New System.Drawing.Size(188, 65)
         Me.label9.Text = "input your write channel and press button to read data"
         '
-        'btnOn
+        'btnReadDI
         '
-        Me.btnOn.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
-        Me.btnOn.Location = New System.Drawing.Point(26, 224)
-        Me.btnOn.Name = "btnOn"
-        Me.btnOn.Size = New System.Drawing.Size(95, 38)
-        Me.btnOn.TabIndex = 14
-        Me.btnOn.Text = "Read DI"
+        Me.btnReadDI.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
+        Me.btnReadDI.Location = New System.Drawing.Point(26, 224)
+        Me.btnReadDI.Name = "btnReadDI"
+        Me.btnReadDI.Size = New System.Drawing.Size(95, 38)
+        Me.btnReadDI.TabIndex = 14
+        Me.btnReadDI.Text = "Read DI"
         '
         'txtTotalChannel
         '
@@ -281,10 +281,10 @@ Partial Class Form1
     Private WithEvents txtReadDIValue As System.Windows.Forms.TextBox
     Private WithEvents panel2 As System.Windows.Forms.Panel
     Private WithEvents label5 As System.Windows.Forms.Label
-    Private WithEvents btnOff As System.Windows.Forms.Button
+    Private WithEvents btnClearDILatch As System.Windows.Forms.Button
     Private WithEvents label10 As System.Windows.Forms.Label
     Private WithEvents label9 As System.Windows.Forms.Label
-    Private WithEvents btnOn As System.Windows.Forms.Button
+    Private WithEvents btnReadDI As System.Windows.Forms.Button
     Private WithEvents txtTotalChannel As System.Windows.Forms.TextBox
     Private WithEvents label2 As System.Windows.Forms.Label
 

@@ -6,7 +6,7 @@ Public Class Form1
     Private HighValue As UInt32 = 0
     Private LowValue As UInt32 = 0
 
-    Private Sub btnOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOn.Click
+    Private Sub btnReadDI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadDI.Click
         Dim ch As Int32 = Int32.Parse(txtTotalChannel.Text)
         Dim address As Int32 = Convert.ToInt32(txtAddress.Text)
         Dim fSuccess As Boolean
@@ -48,7 +48,7 @@ Public Class Form1
         UART.Close(hPort)
     End Sub
 
-    Private Sub btnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOff.Click
+    Private Sub btnClearDILatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearDILatch.Click
         Dim fSuccess As Boolean
         Dim address As Int32 = Convert.ToInt32(txtAddress.Text)
         hPort = UART.Open("COM" + cmbComPort.Text + "," + txtBaudRate.Text)

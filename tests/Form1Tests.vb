@@ -50,34 +50,34 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ReadDIShowsValueAndLatchesMaskedByTotalChannels()
-        Assert.Equal(0, Click("btnOn"))
+        Assert.Equal(0, Click("btnReadDI"))
         Assert.Equal({"A", "A", "F"}, Shown())
         Field("txtTotalChannel").Text = "2"
-        Assert.Equal(0, Click("btnOn"))
+        Assert.Equal(0, Click("btnReadDI"))
         Assert.Equal({"2", "2", "3"}, Shown())
     End Sub
 
     <Fact>
     Public Sub ClearDILatchKeepsLastSampleAndShowsZero()
-        Click("btnOn")
-        Assert.Equal(0, Click("btnOff"))
+        Click("btnReadDI")
+        Assert.Equal(0, Click("btnClearDILatch"))
         Assert.Equal({"0", "0", "0"}, Shown())
         Assert.Equal({"A"}, File.ReadAllLines(ModuleFile))
-        Click("btnOn")
+        Click("btnReadDI")
         Assert.Equal({"A", "0", "0"}, Shown())
     End Sub
 
     <Fact>
     Public Sub FailuresShowMessageBoxes()
-        Click("btnOn")
+        Click("btnReadDI")
         Field("cmbComPort").Text = ""
-        Assert.Equal(1, Click("btnOn"))
-        Assert.Equal(1, Click("btnOff"))
+        Assert.Equal(1, Click("btnReadDI"))
+        Assert.Equal(1, Click("btnClearDILatch"))
         Assert.Equal({"A", "A", "F"}, Shown())
         Assert.Equal({"F", "0", "A"}, File.ReadAllLines(ModuleFile))
         Field("cmbComPort").Text = "1"
         Field("txtAddress").Text = "02"
-        Assert.Equal(3, Click("btnOn"))
+        Assert.Equal(3, Click("btnReadDI"))
         Assert.Equal(ErrCode.ModuleNoResponse, CType(ErrHandling.GetLastError(), ErrCode))
     End Sub
 End Class
